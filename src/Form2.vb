@@ -46,4 +46,9 @@ Public Class Form2
     Private Sub RadioButton3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
         druhCeny = "v_specials_price"
     End Sub
+
+    Function uprcenaK(cena As String)
+        'desetinná čárka z ToString na tečku, jak cenu drží soubor a čte Val
+        Return Replace(cena, ",", ".")
+    End Function
 End Class

@@ -1,0 +1,9 @@
+Public Class MDIParent1
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        'Form1_Load otevře dialog a načte soubor do Gridu
+        Form1.MdiParent = Me
+        Form1.Show()
+    End Sub
+
+End Class
