@@ -6,4 +6,10 @@ Public Class MDIParent1
         Form1.Show()
     End Sub
 
+    Private Sub ToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click
+        'Form2 mění ceny v Gridu Form1
+        Form2.MdiParent = Me
+        Form2.Show()
+    End Sub
+
 End Class
