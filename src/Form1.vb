@@ -91,6 +91,26 @@ Public Class Form1
         Loop
         r.Close()
     End Function
+    ''' <summary>
+    ''' Writes the grid back in the form nacti_soubor reads: raw field names (Name), then one line per row.
+    ''' </summary>
+    Function uloz_soubor(nazev_soubor As String, delic As String)
+        'Uložení Gridu do TXT souboru, kódování 1250 jako při načtení
+        Dim w As System.IO.StreamWriter = New System.IO.StreamWriter(nazev_soubor, False, System.Text.Encoding.GetEncoding(1250))
+        Dim i, j As Integer
+        Dim rew(DataGridView1.ColumnCount - 1) As String
+        For j = 0 To UBound(rew)
+            rew(j) = DataGridView1.Columns(j).Name 'název pole, ne přeložený nadpis
+        Next
+        w.WriteLine(Join(rew, delic))
+        For i = 0 To DataGridView1.RowCount - 1
+            For j = 0 To UBound(rew)
+                rew(j) = DataGridView1.Rows(i).Cells(j).Value
+            Next
+            w.WriteLine(Join(rew, delic))
+        Next
+        w.Close()
+    End Function
     Function loadfile()
         Dim fileName As String
         Dim OpenF As New OpenFileDialog

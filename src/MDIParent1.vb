@@ -12,4 +12,11 @@ Public Class MDIParent1
         Form2.Show()
     End Sub
 
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
+        Dim SaveF As New SaveFileDialog
+        SaveF.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+        SaveF.Filter = "Textový soubor z EasyPopulate (*.txt)|*.txt"
+        If SaveF.ShowDialog(Me) = DialogResult.OK Then Form1.uloz_soubor(SaveF.FileName, Form1.delic)
+    End Sub
+
 End Class
