@@ -28,68 +28,68 @@ Public Class Form1
         ' The file is decoded as Windows code page 1250 (Central European), so a file saved in
         ' another encoding shows wrong accented letters.
         en = System.Text.Encoding.GetEncoding(1250)
-        Dim r As System.IO.StreamReader = New System.IO.StreamReader(nazev_soubor, en)
-        Dim i, pocet As Integer
-        Dim j As Integer
-        Dim zapis, rew() As String 'rew uchovává informace na jednoho rozdělené delic mezery
-        Dim radka() As Object, radka1() As String
-        i = 0 'řádek 0 vždycky obsahuje název polí, to bych rád jako nadpis...
-        pocet = -1 'proměnná pro počet řádků
-        ' The first line holds the field names. An empty file gives Nothing here, and Split then
-        ' throws.
-        zapis = r.ReadLine 'rozkucnutí txt souboru, návrat je až v sub nacti a je to první řádek
-        rew = zapis.Split(delic)
-        'ubound vrací poslední prvek pole tady je to délka pole
-        j = UBound(rew) 'zjistěn jediný vhodný dělič (Chr(9)) a následně rozdělen a ubound vrátí poslední prvek pole (posl.zaznam) 
-        For i = 0 To j
-            Dim neco_new As New DataGridViewTextBoxColumn                      'cyklus krokuje při row=0 a přiřadí headery z pole zapis počínaje indexem 0
-            neco_new.HeaderText = rew(i)
-            With neco_new
-                .HeaderText = rew(i)
-                ' Name keeps the raw field name so Form2 can find cells by v_products_price. Only
-                ' HeaderText is translated.
-                .Name = rew(i)
-                .Visible = True
-                .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
-            End With
-            ' InStr matches substrings, and each test sees the header left by the tests before it.
-            ' Fields spread over several columns keep their suffix, so v_categories_name_1 becomes
-            ' Kategorie_1.
-            If InStr(neco_new.HeaderText, "v_products_model") > 0 Then neco_new.HeaderText = "Kód zboží"
-            If InStr(neco_new.HeaderText, "v_products_image") > 0 Then neco_new.HeaderText = "Uložení obrázku"
-            If InStr(neco_new.HeaderText, "v_products_name") > 0 Then neco_new.HeaderText = "Název zboží" & Replace(neco_new.HeaderText, "v_products_name", "")
-            If InStr(neco_new.HeaderText, "v_products_description") > 0 Then neco_new.HeaderText = "Popis zboží" & Replace(neco_new.HeaderText, "v_products_description", "")
-            If InStr(neco_new.HeaderText, "v_products_url") > 0 Then neco_new.HeaderText = "URL zboží" & Replace(neco_new.HeaderText, "v_products_url", "")
-            If InStr(neco_new.HeaderText, "v_specials_price") > 0 Then neco_new.HeaderText = "Cena (sleva)"
-            If InStr(neco_new.HeaderText, "v_specials_date_avail") > 0 Then neco_new.HeaderText = "Datum změny"
-            If InStr(neco_new.HeaderText, "v_specials_expires_date") > 0 Then neco_new.HeaderText = "Datum expirace"
-            If InStr(neco_new.HeaderText, "v_products_price") > 0 Then neco_new.HeaderText = "Cena"
-            If InStr(neco_new.HeaderText, "v_products_weight") > 0 Then neco_new.HeaderText = "Váha"
-            If InStr(neco_new.HeaderText, "v_date_avail") > 0 Then neco_new.HeaderText = "Datum změny"
-            If InStr(neco_new.HeaderText, "v_date_added") > 0 Then neco_new.HeaderText = "Datum přidání"
-            If InStr(neco_new.HeaderText, "v_products_quantity") > 0 Then neco_new.HeaderText = "Množství"
-            If InStr(neco_new.HeaderText, "v_products_fee_phe") > 0 Then neco_new.HeaderText = "PHE"
-            If InStr(neco_new.HeaderText, "v_products_fee_osa") > 0 Then neco_new.HeaderText = "OSA"
-            If InStr(neco_new.HeaderText, "v_products_info_warranty") > 0 Then neco_new.HeaderText = "Záruka"
-            If InStr(neco_new.HeaderText, "v_manufacturers_name") > 0 Then neco_new.HeaderText = "Výrobce"
-            If InStr(neco_new.HeaderText, "v_categories_name") > 0 Then neco_new.HeaderText = "Kategorie" & Replace(neco_new.HeaderText, "v_categories_name", "")
-            If InStr(neco_new.HeaderText, "v_tax_class_title") > 0 Then neco_new.HeaderText = "Sazba daně"
-            If InStr(neco_new.HeaderText, "v_status") > 0 Then neco_new.HeaderText = "Status zboží"
-            If InStr(neco_new.HeaderText, "EOREOR") > 0 Then neco_new.HeaderText = "EOREOR"
-            DataGridView1.Columns.Add(neco_new)
-        Next
-        Do Until r.EndOfStream
-            pocet = pocet + 1
-            zapis = r.ReadLine
-            rew = zapis.Split(delic) 'uchová prvky pole jako textovou proměnnou oddělenou mezerami
-            ' Wrapping rew in a one-element array makes the loop run once. It passes rew to
-            ' Rows.Add as its value list, one cell per field in header order.
-            radka = {rew}
-            For Each radka1 In radka
-                DataGridView1.Rows.Add(radka1)
+        Using r As System.IO.StreamReader = New System.IO.StreamReader(nazev_soubor, en)
+            Dim i, pocet As Integer
+            Dim j As Integer
+            Dim zapis, rew() As String 'rew uchovává informace na jednoho rozdělené delic mezery
+            Dim radka() As Object, radka1() As String
+            i = 0 'řádek 0 vždycky obsahuje název polí, to bych rád jako nadpis...
+            pocet = -1 'proměnná pro počet řádků
+            ' The first line holds the field names. An empty file gives Nothing here and leaves the grid empty.
+            zapis = r.ReadLine 'rozkucnutí txt souboru, návrat je až v sub nacti a je to první řádek
+            If zapis Is Nothing Then Exit Function
+            rew = zapis.Split(delic)
+            'ubound vrací poslední prvek pole tady je to délka pole
+            j = UBound(rew) 'zjistěn jediný vhodný dělič (Chr(9)) a následně rozdělen a ubound vrátí poslední prvek pole (posl.zaznam) 
+            For i = 0 To j
+                Dim neco_new As New DataGridViewTextBoxColumn                      'cyklus krokuje při row=0 a přiřadí headery z pole zapis počínaje indexem 0
+                neco_new.HeaderText = rew(i)
+                With neco_new
+                    .HeaderText = rew(i)
+                    ' Name keeps the raw field name so Form2 can find cells by v_products_price. Only
+                    ' HeaderText is translated.
+                    .Name = rew(i)
+                    .Visible = True
+                    .AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
+                End With
+                ' InStr matches substrings, and each test sees the header left by the tests before it.
+                ' Fields spread over several columns keep their suffix, so v_categories_name_1 becomes
+                ' Kategorie_1.
+                If InStr(neco_new.HeaderText, "v_products_model") > 0 Then neco_new.HeaderText = "Kód zboží"
+                If InStr(neco_new.HeaderText, "v_products_image") > 0 Then neco_new.HeaderText = "Uložení obrázku"
+                If InStr(neco_new.HeaderText, "v_products_name") > 0 Then neco_new.HeaderText = "Název zboží" & Replace(neco_new.HeaderText, "v_products_name", "")
+                If InStr(neco_new.HeaderText, "v_products_description") > 0 Then neco_new.HeaderText = "Popis zboží" & Replace(neco_new.HeaderText, "v_products_description", "")
+                If InStr(neco_new.HeaderText, "v_products_url") > 0 Then neco_new.HeaderText = "URL zboží" & Replace(neco_new.HeaderText, "v_products_url", "")
+                If InStr(neco_new.HeaderText, "v_specials_price") > 0 Then neco_new.HeaderText = "Cena (sleva)"
+                If InStr(neco_new.HeaderText, "v_specials_date_avail") > 0 Then neco_new.HeaderText = "Datum změny"
+                If InStr(neco_new.HeaderText, "v_specials_expires_date") > 0 Then neco_new.HeaderText = "Datum expirace"
+                If InStr(neco_new.HeaderText, "v_products_price") > 0 Then neco_new.HeaderText = "Cena"
+                If InStr(neco_new.HeaderText, "v_products_weight") > 0 Then neco_new.HeaderText = "Váha"
+                If InStr(neco_new.HeaderText, "v_date_avail") > 0 Then neco_new.HeaderText = "Datum změny"
+                If InStr(neco_new.HeaderText, "v_date_added") > 0 Then neco_new.HeaderText = "Datum přidání"
+                If InStr(neco_new.HeaderText, "v_products_quantity") > 0 Then neco_new.HeaderText = "Množství"
+                If InStr(neco_new.HeaderText, "v_products_fee_phe") > 0 Then neco_new.HeaderText = "PHE"
+                If InStr(neco_new.HeaderText, "v_products_fee_osa") > 0 Then neco_new.HeaderText = "OSA"
+                If InStr(neco_new.HeaderText, "v_products_info_warranty") > 0 Then neco_new.HeaderText = "Záruka"
+                If InStr(neco_new.HeaderText, "v_manufacturers_name") > 0 Then neco_new.HeaderText = "Výrobce"
+                If InStr(neco_new.HeaderText, "v_categories_name") > 0 Then neco_new.HeaderText = "Kategorie" & Replace(neco_new.HeaderText, "v_categories_name", "")
+                If InStr(neco_new.HeaderText, "v_tax_class_title") > 0 Then neco_new.HeaderText = "Sazba daně"
+                If InStr(neco_new.HeaderText, "v_status") > 0 Then neco_new.HeaderText = "Status zboží"
+                If InStr(neco_new.HeaderText, "EOREOR") > 0 Then neco_new.HeaderText = "EOREOR"
+                DataGridView1.Columns.Add(neco_new)
             Next
-        Loop
-        r.Close()
+            Do Until r.EndOfStream
+                pocet = pocet + 1
+                zapis = r.ReadLine
+                rew = zapis.Split(delic) 'uchová prvky pole jako textovou proměnnou oddělenou mezerami
+                ' Wrapping rew in a one-element array makes the loop run once. It passes rew to
+                ' Rows.Add as its value list, one cell per field in header order.
+                radka = {rew}
+                For Each radka1 In radka
+                    DataGridView1.Rows.Add(radka1)
+                Next
+            Loop
+        End Using
     End Function
     ''' <summary>
     ''' Writes the grid back in the form nacti_soubor reads: raw field names (Name), then one line per row.

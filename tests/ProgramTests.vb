@@ -60,8 +60,10 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub CancelledDialogLeavesGridEmpty()
+    Public Sub CancelledDialogOrEmptyFileLeavesGridEmpty()
         Forms.Form1.nacti_soubor("", Forms.Form1.delic)
+        File.WriteAllText(nazev, "")
+        Forms.Form1.nacti_soubor(nazev, Forms.Form1.delic)
         Assert.Equal(0, Forms.Form1.DataGridView1.ColumnCount)
         Assert.Equal(0, Forms.Form1.DataGridView1.RowCount)
     End Sub
