@@ -8,17 +8,20 @@ Public Class Form2
         RadioButton4.Checked = True
     End Sub
     ''' <summary>
-    ''' A non-numeric value in hodnota makes this conversion throw before any row is changed.
+    ''' A non-numeric value in hodnota is reported and no row is changed.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim x, puvodni, zmena As Double
         Dim index As Integer = Form1.DataGridView1.RowCount
+        If Not IsNumeric(hodnota.Text) Then MsgBox("Hodnota musí být číslo.") : Exit Sub
         zmena = hodnota.Text
         Dim i As Integer
-        If druhCeny = "v_products_price" Then
+        If Form1.DataGridView1.Columns.Contains(druhCeny) Then
             For i = 0 To index - 1
                 ' Val reads only the leading number and gives 0 for text it cannot parse.
-                puvodni = Val(Form1.DataGridView1.Rows(i).Cells("v_products_price").Value)
+                ' A row with no price in the column (no special price) keeps none.
+                If Form1.DataGridView1.Rows(i).Cells(druhCeny).Value = "" Then Continue For
+                puvodni = Val(Form1.DataGridView1.Rows(i).Cells(druhCeny).Value)
                 If druh = "%" Then
                     ' For example, a price of 200 becomes 220 with 10 and 180 with -10.
                     x = puvodni * (zmena / 100 + 1)
@@ -26,7 +29,7 @@ Public Class Form2
                 ElseIf druh = "" Then
                     x = puvodni + zmena
                 End If
-                Form1.DataGridView1.Rows(i).Cells.Item("v_products_price").Value = uprcenaK(x.ToString)
+                Form1.DataGridView1.Rows(i).Cells.Item(druhCeny).Value = uprcenaK(x.ToString)
             Next
         End If
     End Sub

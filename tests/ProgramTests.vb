@@ -11,9 +11,9 @@ Public Class ProgramTests
 
     Private ReadOnly en As Encoding = Encoding.GetEncoding(1250)
     Private ReadOnly radky As String() = {
-        "v_products_model" & vbTab & "v_products_name_1" & vbTab & "v_products_price" & vbTab & "v_categories_name_1" & vbTab & "EOREOR",
-        "K001" & vbTab & "Žluťoučký kůň" & vbTab & "200" & vbTab & "Hračky" & vbTab & "EOREOR",
-        "K002" & vbTab & "Příliš drahá čepice" & vbTab & "150" & vbTab & "Oblečení" & vbTab & "EOREOR"}
+        "v_products_model" & vbTab & "v_products_name_1" & vbTab & "v_products_price" & vbTab & "v_categories_name_1" & vbTab & "v_specials_price" & vbTab & "EOREOR",
+        "K001" & vbTab & "Žluťoučký kůň" & vbTab & "200" & vbTab & "Hračky" & vbTab & "180" & vbTab & "EOREOR",
+        "K002" & vbTab & "Příliš drahá čepice" & vbTab & "150" & vbTab & "Oblečení" & vbTab & "" & vbTab & "EOREOR"}
     Private ReadOnly nazev As String = Path.GetTempFileName()
 
     ' Opens the file as a user does: Soubor > Otevřít in the main window, with the dialog's answer set.
@@ -25,16 +25,18 @@ Public Class ProgramTests
         Forms.MDIParent1.OpenToolStripMenuItem.PerformClick()
     End Sub
 
-    Private Sub ZmenCenu(hodnota As String, procent As Boolean)
+    Private Sub ZmenCenu(hodnota As String, procent As Boolean, Optional sleva As Boolean = False)
         Forms.MDIParent1.ToolStripMenuItem2.PerformClick()
         Forms.Form2.hodnota.Text = hodnota
         Forms.Form2.RadioButton2.Checked = Not procent
         Forms.Form2.RadioButton1.Checked = procent
+        Forms.Form2.RadioButton4.Checked = Not sleva
+        Forms.Form2.RadioButton3.Checked = sleva
         Forms.Form2.Button1.PerformClick()
     End Sub
 
-    Private Function Cena(i As Integer) As Object
-        Return Forms.Form1.DataGridView1.Rows(i).Cells("v_products_price").Value
+    Private Function Cena(i As Integer, Optional pole As String = "v_products_price") As Object
+        Return Forms.Form1.DataGridView1.Rows(i).Cells(pole).Value
     End Function
 
     <Fact>
@@ -77,6 +79,33 @@ Public Class ProgramTests
         ZmenCenu("-10", False)
         Assert.Equal("210", Cena(0))
         Assert.Equal("155", Cena(1))
+    End Sub
+
+    <Fact>
+    Public Sub SpecialPriceChangesOnlyRowsThatHaveOne()
+        Otevri()
+        ZmenCenu("10", True, True)
+        Assert.Equal("198", Cena(0, "v_specials_price"))
+        Assert.Equal("", Cena(1, "v_specials_price"))
+        Assert.Equal("200", Cena(0))
+    End Sub
+
+    <Fact>
+    Public Sub NonNumericValueIsReportedAndChangesNothing()
+        Otevri()
+        ' MsgBox waits for the user: the timer closes it as the user would.
+        Dim zavreno As Boolean
+        Dim casovac As New Windows.Forms.Timer With {.Interval = 200}
+        AddHandler casovac.Tick, Sub()
+                                     For Each okno As Windows.Forms.Form In Windows.Forms.Application.OpenForms
+                                         If okno.Modal Then okno.Close() : zavreno = True : Exit For
+                                     Next
+                                 End Sub
+        casovac.Start()
+        ZmenCenu("", False)
+        casovac.Stop()
+        Assert.True(zavreno)
+        Assert.Equal("200", Cena(0))
     End Sub
 
     <Fact>
