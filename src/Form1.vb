@@ -32,7 +32,6 @@ Public Class Form1
             Dim i, pocet As Integer
             Dim j As Integer
             Dim zapis, rew() As String 'rew uchovává informace na jednoho rozdělené delic mezery
-            Dim radka() As Object, radka1() As String
             i = 0 'řádek 0 vždycky obsahuje název polí, to bych rád jako nadpis...
             pocet = -1 'proměnná pro počet řádků
             ' The first line holds the field names. An empty file gives Nothing here and leaves the grid empty.
@@ -82,12 +81,7 @@ Public Class Form1
                 pocet = pocet + 1
                 zapis = r.ReadLine
                 rew = zapis.Split(delic) 'uchová prvky pole jako textovou proměnnou oddělenou mezerami
-                ' Wrapping rew in a one-element array makes the loop run once. It passes rew to
-                ' Rows.Add as its value list, one cell per field in header order.
-                radka = {rew}
-                For Each radka1 In radka
-                    DataGridView1.Rows.Add(radka1)
-                Next
+                DataGridView1.Rows.Add(rew)
             Loop
         End Using
     End Function
