@@ -106,13 +106,11 @@ Public Class Form1
         w.Close()
     End Function
     Function loadfile()
-        Dim fileName As String
         Dim OpenF As New OpenFileDialog
         OpenF.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
         OpenF.Filter = "Textový soubor z EasyPopulate (*.txt)|*.txt"
         OpenF.ShowDialog(Me)
-        fileName = OpenF.FileName 'string proměnná je udržována vždy po další operaci se souborem při vyvolání dialogu
-        nazev_soubor = OpenF.FileName
+        nazev_soubor = OpenF.FileName 'string proměnná je udržována vždy po další operaci se souborem při vyvolání dialogu
 
         Return nazev_soubor
 
