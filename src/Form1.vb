@@ -29,11 +29,10 @@ Public Class Form1
         ' another encoding shows wrong accented letters.
         en = System.Text.Encoding.GetEncoding(1250)
         Using r As System.IO.StreamReader = New System.IO.StreamReader(nazev_soubor, en)
-            Dim i, pocet As Integer
+            Dim i As Integer
             Dim j As Integer
             Dim zapis, rew() As String 'rew uchovává informace na jednoho rozdělené delic mezery
             i = 0 'řádek 0 vždycky obsahuje název polí, to bych rád jako nadpis...
-            pocet = -1 'proměnná pro počet řádků
             ' The first line holds the field names. An empty file gives Nothing here and leaves the grid empty.
             zapis = r.ReadLine 'rozkucnutí txt souboru, návrat je až v sub nacti a je to první řádek
             If zapis Is Nothing Then Exit Function
@@ -78,7 +77,6 @@ Public Class Form1
                 DataGridView1.Columns.Add(neco_new)
             Next
             Do Until r.EndOfStream
-                pocet = pocet + 1
                 zapis = r.ReadLine
                 rew = zapis.Split(delic) 'uchová prvky pole jako textovou proměnnou oddělenou mezerami
                 DataGridView1.Rows.Add(rew)
