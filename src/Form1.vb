@@ -41,7 +41,6 @@ Public Class Form1
             j = UBound(rew) 'zjistěn jediný vhodný dělič (Chr(9)) a následně rozdělen a ubound vrátí poslední prvek pole (posl.zaznam) 
             For i = 0 To j
                 Dim neco_new As New DataGridViewTextBoxColumn                      'cyklus krokuje při row=0 a přiřadí headery z pole zapis počínaje indexem 0
-                neco_new.HeaderText = rew(i)
                 With neco_new
                     .HeaderText = rew(i)
                     ' Name keeps the raw field name so Form2 can find cells by v_products_price. Only
