@@ -12,12 +12,12 @@ Public Class Form2
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim x, puvodni, zmena As Double
-        Dim index As Integer = Form1.DataGridView1.RowCount
+        Dim pocet As Integer = Form1.DataGridView1.RowCount
         If Not IsNumeric(hodnota.Text) Then MsgBox("Hodnota musí být číslo.") : Exit Sub
         zmena = hodnota.Text
         Dim i As Integer
         If Form1.DataGridView1.Columns.Contains(druhCeny) Then
-            For i = 0 To index - 1
+            For i = 0 To pocet - 1
                 ' Val reads only the leading number and gives 0 for text it cannot parse.
                 ' A row with no price in the column (no special price) keeps none.
                 If Form1.DataGridView1.Rows(i).Cells(druhCeny).Value = "" Then Continue For
